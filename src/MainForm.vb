@@ -76,7 +76,7 @@ Public Class MainForm
     End Sub
 
     Protected Overrides Sub OnResize(ByVal ea As EventArgs)
-
+        MyBase.OnResize(ea)
         If portWorking Then
             Dim g As Graphics = Me.CreateGraphics()
             Me.Refresh()
