@@ -32,8 +32,6 @@ Partial Class MainForm
         Me.Label6 = New System.Windows.Forms.Label
         Me.todayTextBox = New System.Windows.Forms.Label
         Me.usbSerialNumberTextBox = New System.Windows.Forms.TextBox
-        Me.fileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.exitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.animationTimer = New System.Windows.Forms.Timer(Me.components)
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip
         Me.fileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
