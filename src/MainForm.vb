@@ -41,8 +41,7 @@ Public Class MainForm
         ' Drawn straight onto the form on every tick, so the sky at 380,50 (300x280) is repainted
         ' even when the port is not working.
         g.DrawImage(skyImage, 380, 50, 300, 280)
-        Dim tdoday As DateTime = Now()
-        todayTextBox.Text = tdoday.ToString()
+        todayTextBox.Text = Now().ToString()
         g.Dispose()
 
         If portWorking Then
@@ -78,9 +77,7 @@ Public Class MainForm
     Protected Overrides Sub OnResize(ByVal ea As EventArgs)
         MyBase.OnResize(ea)
         If portWorking Then
-            Dim g As Graphics = Me.CreateGraphics()
             Me.Refresh()
-            g.Dispose()
         End If
     End Sub
 
