@@ -12,7 +12,7 @@ Public Class MainForm
     Private usbSerialNumber As UInt32
     Private portWorking As Boolean
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub MainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         skyImage = My.Resources.BlueSky
         dllVersion = VantageProDll.GetDllVersion_V()
         dllVersionTextBox.Text = dllVersion.ToString()
@@ -52,15 +52,15 @@ Public Class MainForm
                 VantageProDll.LoadCurrentVantageData_V()
             End If
 
-            Dim temp As Single = VantageProDll.GetOutsideTemp_V()
-            Dim ctemp As Single = VantageProDll.GetInsideTemp_V()
-            Dim ohum As Short = VantageProDll.GetOutsideHumidity_V()
-            Dim chum As Short = VantageProDll.GetInsideHumidity_V()
+            Dim outsideTemp As Single = VantageProDll.GetOutsideTemp_V()
+            Dim insideTemp As Single = VantageProDll.GetInsideTemp_V()
+            Dim outsideHum As Short = VantageProDll.GetOutsideHumidity_V()
+            Dim insideHum As Short = VantageProDll.GetInsideHumidity_V()
 
-            insideTempTextBox.Text = ctemp.ToString()
-            outsideTempTextBox.Text = temp.ToString()
-            insideHumTextBox.Text = chum.ToString()
-            outsideHumTextBox.Text = ohum.ToString()
+            insideTempTextBox.Text = insideTemp.ToString()
+            outsideTempTextBox.Text = outsideTemp.ToString()
+            insideHumTextBox.Text = insideHum.ToString()
+            outsideHumTextBox.Text = outsideHum.ToString()
 
             currentImage = currentImage + animationStep
 
